@@ -85,7 +85,7 @@ Public Class cls_Common
                         .lbl_Msg_Top.Text = "［JAN13］入力は１３文字まで"
                     End If
                 Case .cnst_CODE39
-                    If .txt_Input.Text.Length < 100 Then
+                    If .txt_Input.Text.Length = 0 Then
                         .Is_Exist_Error = True
                         .lbl_Msg_Top.Text = "コードを入力してください。"
                     Else
