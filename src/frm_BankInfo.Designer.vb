@@ -285,7 +285,7 @@ Partial Class frm_BankInfo
         '
         Me.lbl_Mail.Location = New System.Drawing.Point(20, 25)
         Me.lbl_Mail.Name = "lbl_Mail"
-        Me.lbl_Mail.Size = New System.Drawing.Size(600, 40)
+        Me.lbl_Mail.Size = New System.Drawing.Size(600, 50)
         Me.lbl_Mail.TabIndex = 0
         Me.lbl_Mail.Text = "お礼のメールをお送りいたします。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "お名前とメールアドレスをお知らせください。"
         '

@@ -50,7 +50,7 @@ Partial Class frm_CoffeeWare
         Me.lbx_Donate_List.ItemHeight = 19
         Me.lbx_Donate_List.Location = New System.Drawing.Point(40, 295)
         Me.lbx_Donate_List.Name = "lbx_Donate_List"
-        Me.lbx_Donate_List.Size = New System.Drawing.Size(330, 80)
+        Me.lbx_Donate_List.Size = New System.Drawing.Size(330, 100)
         Me.lbx_Donate_List.TabIndex = 2
         '
         'btn_Display_Bank
@@ -68,7 +68,7 @@ Partial Class frm_CoffeeWare
         Me.AutoScaleDimensions = New System.Drawing.SizeF(120.0!, 120.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(664, 395)
+        Me.ClientSize = New System.Drawing.Size(664, 415)
         Me.Controls.Add(Me.btn_Display_Bank)
         Me.Controls.Add(Me.lbx_Donate_List)
         Me.Controls.Add(Me.lbl_Select)

@@ -138,13 +138,14 @@ Partial Class frm_Main
         Me.txt_Remarks.Multiline = True
         Me.txt_Remarks.Name = "txt_Remarks"
         Me.txt_Remarks.ReadOnly = True
-        Me.txt_Remarks.Size = New System.Drawing.Size(596, 130)
+        Me.txt_Remarks.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txt_Remarks.Size = New System.Drawing.Size(596, 180)
         Me.txt_Remarks.TabIndex = 8
         '
         'pic_Code
         '
         Me.pic_Code.BackColor = System.Drawing.Color.White
-        Me.pic_Code.Location = New System.Drawing.Point(12, 315)
+        Me.pic_Code.Location = New System.Drawing.Point(12, 365)
         Me.pic_Code.Name = "pic_Code"
         Me.pic_Code.Size = New System.Drawing.Size(596, 260)
         Me.pic_Code.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
@@ -162,7 +163,7 @@ Partial Class frm_Main
         Me.AutoScaleDimensions = New System.Drawing.SizeF(120.0!, 120.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(620, 590)
+        Me.ClientSize = New System.Drawing.Size(620, 640)
         Me.Controls.Add(Me.pic_Code)
         Me.Controls.Add(Me.txt_Remarks)
         Me.Controls.Add(Me.txt_Input)
