@@ -64,7 +64,9 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Save_WritesCodeAsPng()
-        Dim file_name As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        ' A folder of its own: Mono's file dialog can hang making thumbnails of other images.
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+        Dim file_name As String = Path.Combine(folder, "code.png")
         Input(Main.cnst_CODE39, "SAVE-39")
         Main.SaveFileDialog1.FileName = file_name
         Using timer As New Timer With {.Interval = 300}
@@ -80,7 +82,7 @@ Public Class MainWindowTests
         Using saved As New Bitmap(file_name)
             Assert.Equal("SAVE-39", New BarcodeReader().Decode(saved).Text)
         End Using
-        File.Delete(file_name)
+        Directory.Delete(folder, True)
     End Sub
 
     Private Sub Drop(file_name As String)
