@@ -76,7 +76,7 @@ Public Class LinkForm_SendMail
             .EnableSsl = True
             .DeliveryMethod = SmtpDeliveryMethod.Network
             .UseDefaultCredentials = False
-            .Credentials = New System.Net.NetworkCredential("YOUR_SMTP_USER", "YOUR_SMTP_PASSWORD")
+            .Credentials = New System.Net.NetworkCredential(System.Configuration.ConfigurationManager.AppSettings("SmtpUser"), System.Configuration.ConfigurationManager.AppSettings("SmtpPassword"))
             .Timeout = 15000
         End With
         Try

@@ -34,17 +34,19 @@ Public Class cls_System
         Else
             ' 取得したキーの値(AppliedDPI)をDPIに設定
             dpi = CType(key.GetValue("AppliedDPI"), Integer)
+            ' 表にない値は比例で求める (例: 168 DPI は 175%)
+            scale = dpi * 100 \ 96
 
             ' 判定
             For i As Integer = 0 To def_value.Length - 1
-                ' Only the four listed DPI values match. Any other value leaves scale at 0, and 0
-                ' is returned.
+                ' The four listed DPI values take their percentage from the table.
                 If dpi = def_value(i) Then
                     scale = ret_value(i)
                     Exit For
                 End If
             Next
         End If
+        key.Close()
 
         Return scale
     End Function

@@ -16,7 +16,7 @@ Public Class DDAndScaleTests
     Public Sub DPIScale_FollowsAppliedDPI()
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Control Panel\Desktop\WindowMetrics")
             Try
-                For Each dpi_scale In {(120, 125), (144, 150), (100, 0)}
+                For Each dpi_scale In {(120, 125), (144, 150), (168, 175)}
                     key.SetValue("AppliedDPI", dpi_scale.Item1)
                     Assert.Equal(dpi_scale.Item2, New cls_System().Fnc_DPI_Scale())
                 Next
