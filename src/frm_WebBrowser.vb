@@ -36,24 +36,23 @@ Public Class frm_WebBrowser
         ' ActiveXInstance stays Nothing until the browser control exists, so earlier slider
         ' changes do nothing.
         Dim wb As Object = WebBrowser1.ActiveXInstance
-        ' Slider range 50 to 150 (default 100), passed unchanged as the zoom argument.
-        Dim zoom As Object = TrackBar_Browser.Value
         If wb Is Nothing = False Then
             ' IWebBrowser2 is a non-public nested type, so it is looked up by name in the Forms
             ' assembly.
             Dim asm As Assembly = Assembly.GetAssembly(GetType(System.Windows.Forms.Form))
-            Dim UnsafeNativeMethodsType As Type = asm.GetType _
+            Dim IWebBrowser2Type As Type = asm.GetType _
             ("System.Windows.Forms.UnsafeNativeMethods+IWebBrowser2")
-            UnsafeNativeMethodsType.GetMethod("ExecWB").Invoke(wb, BindingFlags.InvokeMethod, _
-                                   Nothing, New Object() {63, 0, zoom, IntPtr.Zero}, Nothing)
+            ' Slider range 50 to 150 (default 100), passed unchanged as the zoom argument.
+            IWebBrowser2Type.GetMethod("ExecWB").Invoke(wb, BindingFlags.InvokeMethod, _
+                                   Nothing, New Object() {63, 0, TrackBar_Browser.Value, IntPtr.Zero}, Nothing)
         End If
     End Sub
 
-    Private Sub btn_Browser_Refresh_MouseEnter(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseEnter
+    Private Sub btn_Browser_GoBack_MouseEnter(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseEnter
         btn_Browser_GoBack.BackColor = Color.Yellow
     End Sub
 
-    Private Sub btn_Browser_Refresh_MouseLeave(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseLeave
+    Private Sub btn_Browser_GoBack_MouseLeave(sender As Object, e As EventArgs) Handles btn_Browser_GoBack.MouseLeave
         btn_Browser_GoBack.BackColor = Color.Gainsboro
     End Sub
 
