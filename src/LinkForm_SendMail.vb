@@ -5,7 +5,7 @@ Imports System.Text.RegularExpressions
 
 Public Class LinkForm_SendMail
     Public ReturnCode As Integer
-    Private Sub frm_SendMail_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub LinkForm_SendMail_Load(sender As Object, e As EventArgs) Handles Me.Load
         '基本設定
         Me.Text = frm_Main.App_Name & "  サンプル社への連絡"
         Me.lbl_Msg.Visible = False
@@ -15,8 +15,8 @@ Public Class LinkForm_SendMail
     Private Sub btn_Send_Click(sender As Object, e As EventArgs) Handles btn_Send.Click
         Const NO_INPUT_MSG As String = "未入力の項目があります。" & vbCr & "すべての項目に入力してください。"
         '名前、アドレス、内容の入力チェック
-        If IsDBNull((Me.txt_UserName.Text)) = False AndAlso Me.txt_UserName.Text <> "" AndAlso
-            IsDBNull((Me.txt_address_1.Text)) = False AndAlso Me.txt_address_1.Text <> "" AndAlso
+        If IsDBNull(Me.txt_UserName.Text) = False AndAlso Me.txt_UserName.Text <> "" AndAlso
+            IsDBNull(Me.txt_address_1.Text) = False AndAlso Me.txt_address_1.Text <> "" AndAlso
             IsDBNull(Me.txt_Address_2_A.Text) = False AndAlso Me.txt_Address_2_A.Text <> "" AndAlso
             IsDBNull(Me.txt_Address_2_B.Text) = False AndAlso Me.txt_Address_2_B.Text <> "" AndAlso Not (
             IsDBNull(Me.txt_Memo.Text) OrElse Me.txt_Memo.Text = "") Then
@@ -36,7 +36,7 @@ Public Class LinkForm_SendMail
                 ' The label has to be repainted now, because Send blocks this thread for up to the
                 ' 15 second timeout.
                 Me.Refresh()
-                If IsDBNull((Me.txt_Memo.Text)) Then Me.txt_Memo.Text = ""
+                If IsDBNull(Me.txt_Memo.Text) Then Me.txt_Memo.Text = ""
 
                 prc_Send_Mail()
                 ' The form closes whether the send succeeded or failed, since prc_Send_Mail
