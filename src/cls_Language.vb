@@ -34,7 +34,7 @@ Public Class cls_Language
     ''' </summary>
     Public Sub prc_Set_Language()
         ' Lowercased so the match ignores case, e.g. "ja-JP" becomes "ja-jp".
-        Dim dsp_lng = CultureInfo.CurrentCulture.Name.ToString().ToLower()
+        Dim dsp_lng = CultureInfo.CurrentCulture.Name.ToLower()
         Select Case dsp_lng
             Case "ja-jp"
                 Disp_Language = "JA"
